@@ -136,13 +136,14 @@ Public Class Form1Tests
         Start("attach 1 1 3 Meter", "accel 0 4")
         WaitForText("acceleration1Txt", "4")
         Box("sensitivity1Txt").Text = "2"
+        Box("sensitivity2Txt").Text = "3"
+        Box("sensitivity3Txt").Text = "4"
 
-        Append("detach")
+        Assert.Null(MessageShownBy(Sub() Append("detach")))
         WaitForText("attachedTxt", "False")
-        For Each name In {"nameTxt", "serialTxt", "versionTxt", "axesTxt", "acceleration1Txt"}
+        For Each name In {"nameTxt", "serialTxt", "versionTxt", "axesTxt", "acceleration1Txt", "sensitivity1Txt", "sensitivity2Txt", "sensitivity3Txt"}
             Assert.Equal("", Box(name).Text)
         Next
-        Assert.Equal("0", Box("sensitivity1Txt").Text)
         Assert.False(Box("sensitivity1Txt").Enabled)
         Assert.False(Box("sensitivity3Txt").Enabled)
     End Sub

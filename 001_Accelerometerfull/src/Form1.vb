@@ -99,17 +99,19 @@ Public Class Form1
         'When the sensitivity changed for an axis
         Try
             ' Every keystroke is sent to the device at once. Double.Parse follows the current
-            ' culture's decimal separator. Text that is not a number, such as "a", sets the axis
-            ' to 0 and the box to "0". That raises TextChanged once more, which parses "0" without
-            ' error and stops.
+            ' culture's decimal separator. While the device is attached, text that is not a number,
+            ' such as "a", sets the axis to 0 and the box to "0". That raises TextChanged once more,
+            ' which parses "0" without error and stops. While it is not, such text is left alone.
             phidgetAccel.axes(0).Sensitivity = Double.Parse(sensitivity1Txt.Text)
         Catch exp As Phidgets.PhidgetException
             'Trap any Phidget-specific exceptions
             MessageBox.Show(exp.ToString)
         Catch exp As FormatException
             'Trap any invalid data entry exceptions (e.g. letters)
-            phidgetAccel.axes(0).Sensitivity = 0
-            sensitivity1Txt.Text = "0"
+            If phidgetAccel.Attached Then
+                phidgetAccel.axes(0).Sensitivity = 0
+                sensitivity1Txt.Text = "0"
+            End If
         End Try
     End Sub
 
@@ -122,8 +124,10 @@ Public Class Form1
             MessageBox.Show(exp.ToString)
         Catch exp As FormatException
             'Trap any invalid data entry exceptions (e.g. letters)
-            phidgetAccel.axes(1).Sensitivity = 0
-            sensitivity2Txt.Text = "0"
+            If phidgetAccel.Attached Then
+                phidgetAccel.axes(1).Sensitivity = 0
+                sensitivity2Txt.Text = "0"
+            End If
         End Try
     End Sub
 
@@ -136,8 +140,10 @@ Public Class Form1
             MessageBox.Show(exp.ToString)
         Catch exp As FormatException
             'Trap any invalid data entry exceptions (e.g. letters)
-            phidgetAccel.axes(2).Sensitivity = 0
-            sensitivity3Txt.Text = "0"
+            If phidgetAccel.Attached Then
+                phidgetAccel.axes(2).Sensitivity = 0
+                sensitivity3Txt.Text = "0"
+            End If
         End Try
     End Sub
 End Class

@@ -94,6 +94,9 @@ Public Class Accelerometer
             If axisList(index).Read(reading) Then RaiseEvent AccelerationChange(Me, New Events.AccelerationChangeEventArgs(index))
         ElseIf line = "detach" Then
             isAttached = False
+            For index = 0 To axisList.Count - 1
+                axisList(index).Attached = False
+            Next
             RaiseEvent Detach(Me, New Events.DetachEventArgs)
         ElseIf word(0) = "error" AndAlso word.Length > 1 Then
             RaiseEvent [Error](Me, New Events.ErrorEventArgs(line.Substring(6)))
@@ -132,6 +135,7 @@ Public Class AccelerometerAxis
     Private lastRaised As Double?
     Private reading As Double
     Private trigger As Double
+    Friend Attached As Boolean = True
 
     Public ReadOnly Property Acceleration As Double
         Get
@@ -146,6 +150,7 @@ Public Class AccelerometerAxis
         End Get
         Set(value As Double)
             If value < 0 Then Throw New PhidgetException("Sensitivity can't be below 0.")
+            If Not Attached Then Throw New PhidgetException("The device is not attached.")
             trigger = value
         End Set
     End Property
