@@ -13,8 +13,8 @@ Public Class Form1
             RemoveHandler phidgetAccel.AccelerationChange, AddressOf phidgetAccel_AccelerationChange
             ' This lets already queued window messages run before the device object is closed.
             System.Windows.Forms.Application.DoEvents()
-            phidgetAccel.close()
         End If
+        phidgetAccel.close()
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
