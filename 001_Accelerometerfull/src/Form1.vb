@@ -51,7 +51,7 @@ Public Class Form1
         'When the Phidget is attached, display its information in the info text boxes
         serialTxt.Text = Str(phidgetAccel.SerialNumber)
         attachedTxt.Text = phidgetAccel.Attached.ToString
-        nameTxt.Text = phidgetAccel.Name.ToString
+        nameTxt.Text = phidgetAccel.Name
         serialTxt.Text = phidgetAccel.SerialNumber.ToString
         versionTxt.Text = phidgetAccel.Version.ToString
         axesTxt.Text = phidgetAccel.axes.Count.ToString
